@@ -27,7 +27,8 @@ Partial Public Class frmStandard
         Left = (frmMain.Left + 3)
 
         ' ResetButtons ends in ResetAdjusters, which reads DecEngine.Limpers and Raisers, so the
-        ' settings file is read before the first reset.
+        ' engine is created and the settings file read before the first reset.
+        DecEngine = New cDecisionEngine
         DecEngine.ReadSettingsFile()
         Call ResetButtons(True, False, True, True, True, True)
         btnActiveOpps1.TabIndex = 0

@@ -331,9 +331,17 @@ Partial Public Class frmStandard : Inherits System.Windows.Forms.Form
 #Region " GotFocus for Motion Factor "
     Private Sub txtBetOther_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtBetOther.GotFocus
         txtBetOther.SelectAll()
-        ' Cleared while the bet box has focus and set again only when the pot size box loses
-        ' focus.
+        ' Cleared while the bet box has focus and set again when it loses focus.
         ReadyToInputCards = False
+    End Sub
+
+    ' Keys typed into the pot, limit and bet boxes are not cards.
+    Private Sub InputBoxes_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbPotSize.GotFocus, cmbTableLimit.GotFocus
+        ReadyToInputCards = False
+    End Sub
+
+    Private Sub InputBoxes_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbTableLimit.LostFocus, txtBetOther.LostFocus
+        ReadyToInputCards = True
     End Sub
 #End Region
 #Region " Update PotOdds "

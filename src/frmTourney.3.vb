@@ -345,7 +345,7 @@ Partial Public Class frmTourney
         If frmMain.NewHand.ActivePlayers > 0 Then
             Player(0).Position = CType(Player(0).GetPlayerPos(NoYet2Bet, CByte(frmMain.NewHand.ActivePlayers), frmMain.NewHand.HandStatus), PlayerPosition)
             ' Looked up after Position is set, since it is indexed by it.
-            PosAdj = DecEngine.Positions(Player(0).Position)
+            PosAdj = DecEngine.PosAdj(Player(0).Position)
             UpdatePotOdds()
         Else
             ' warn that active opponents hasn't been entered

@@ -91,7 +91,7 @@ Partial Public Class frmTourney
                     ' changed before the flop. Both flags are cleared so the next call does not
                     ' restart it.
                     If frmMain.Computing = False AndAlso (frmMain.CardsChanged = True Or _
-                        (NoOpponentsChanged = True And frmMain.NewHand.HandStatus < WinProbability.HandStatusCode.Flop)) Then 'If NO computation is running and cards were changed
+                        (NoOpponentsChanged = True And frmMain.NewHand.HandStatus < Hand.Status.Flop)) Then 'If NO computation is running and cards were changed
 
                         frmMain.CardsChanged = False
                         frmMain.BlankWinPercentLabels()
@@ -264,6 +264,15 @@ Partial Public Class frmTourney
         Catch
             'Case where cmbOppChips not yet populated ...
         End Try
+    End Sub
+
+    ' Keys typed into the stack and blinds boxes are not cards.
+    Private Sub InputBoxes_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbBlinds.GotFocus, cmbMaxOppChips.GotFocus, cmbMyChips.GotFocus
+        ReadyToInputCards = False
+    End Sub
+
+    Private Sub cmbBlinds_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbBlinds.LostFocus
+        ReadyToInputCards = True
     End Sub
 
     Private Sub cmbMaxOppChips_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbMaxOppChips.LostFocus
