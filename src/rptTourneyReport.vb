@@ -1,16 +1,7 @@
 ''' <summary>
-''' The Tourney hand history report, read from tblTourneyHistory, with the headings frmRptCreator
-''' fills in.
+''' The Tourney hand history report, read from tblTourneyHistory. It has the same headings as the
+''' Standard report, which frmRptCreator fills in the same way.
 ''' </summary>
 Public Class rptTourneyReport
-    Inherits CrystalDecisions.CrystalReports.Engine.ReportDocument
-
-    Public Sub New()
-        MyBase.New()
-        For Each Name As String In New String() {"txtsubHeading1", "txtStartDate", "txtEndDate", _
-                "txtHC1", "txtHC2", "txtFlop1", "txtFlop2", "txtFlop3", "txtTurn", "txtRiver"}
-            ReportDefinition.ReportObjects.Add(New CrystalDecisions.CrystalReports.Engine.TextObject With {.Name = Name})
-        Next
-    End Sub
-
+    Inherits rptHolecardResultsByDateRange
 End Class
