@@ -55,7 +55,7 @@ Public Class Main
     Private Sub Main_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
         Dim Key As Char = Char.ToUpper(e.KeyChar)
 
-        If StandardMod And Not frmStd.ReadyToInputCards Then Exit Sub
+        If StandardMod AndAlso Not frmStd.ReadyToInputCards Then Exit Sub
         If Not StandardMod AndAlso Not fTourney.ReadyToInputCards Then Exit Sub
         If RankKeys.IndexOf(Key) >= 0 Then
             TypedRank = RankKeys.IndexOf(Key) + 1
