@@ -14,8 +14,7 @@ Module HandHistory
     Public Sub WriteToDatabase(ByVal Result As Hand.Outcome)
         Dim Advisor As Object = fTourney
         Dim Table As String = "tblTourneyHistory"
-        Dim Cards() As Card = {frmMain.Card1, frmMain.Card2, frmMain.Flop1, frmMain.Flop2, _
-            frmMain.Flop3, frmMain.Turn, frmMain.River}
+        Dim Cards() As Card = frmMain.HandCards()
         Dim Slots() As String = {"HC1", "HC2", "Flop1", "Flop2", "Flop3", "Turn", "River"}
         Dim Columns As New List(Of String)(New String() {"Date", "Outcome", "PlayerPosAtPreFlop", "NoPlayersAtPreFlop"})
         Dim Values As New List(Of Object)

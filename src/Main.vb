@@ -102,7 +102,10 @@ Public Class Main
         ShowCards()
     End Sub
 
-    Private Function HandCards() As Card()
+    ''' <summary>
+    ''' The seven card slots in order: hole cards, flop, turn and river.
+    ''' </summary>
+    Public Function HandCards() As Card()
         Return New Card() {Card1, Card2, Flop1, Flop2, Flop3, Turn, River}
     End Function
 
