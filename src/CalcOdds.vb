@@ -139,7 +139,7 @@ Friend Module CalcOdds
                 ' percent.
                 frmStd.Player(0).WinPercent = CSng((NoWins/iNoIterations)) 
                 ' Odds against winning: a win fraction of 0.25 gives 1 / 0.25 - 1 = 3, shown as
-                ' 3.0. The tournament branch does not set WinOdds.
+                ' 3.0. Both branches and the stored odds set WinOdds again below.
                 frmStd.Player(0).WinOdds = CSng(((1/(NoWins/iNoIterations)) - 1)) 
             Else
                 fTourney.Player(0).WinPercent = CSng(NoWins/iNoIterations)
@@ -165,8 +165,10 @@ Friend Module CalcOdds
             End If
         End If
         If frmMain.StandardMod Then
+            frmStd.Player(0).WinOdds = CSng(1 / frmStd.Player(0).WinPercent - 1)
             frmStd.txtWinOdds.Text = frmStd.Player(0).WinOdds.ToString("F1")
         Else
+            fTourney.Player(0).WinOdds = CSng(1 / fTourney.Player(0).WinPercent - 1)
             fTourney.txtWinOdds.Text = fTourney.Player(0).WinOdds.ToString("F1")
         End If
         ' Counters are cleared again after the result has been stored on the player.
@@ -322,18 +324,21 @@ Friend Module CalcOdds
     ''' must be set before it is called.
     ''' </summary>
     Public Sub TestForDupes(ByVal NoPlayers As Integer)
-        Dim i, j As Short
+        Dim i, j, k As Short
         Dim Deck1 As New Deck
         For i = 0 To NoPlayers
-            For j = 1 To NoPlayers - 2
-                If i <> j And PlayerHand(j).Cards(0).Suit = PlayerHand(j + 1).Cards(0).Suit And _
-                        PlayerHand(j).Cards(0).Value = PlayerHand(j + 1).Cards(0).Value Then
-                    System.Diagnostics.Debugger.Break()
-                End If
-                If i <> j And PlayerHand(j).Cards(1).Suit = PlayerHand(j + 1).Cards(1).Suit And _
-                        PlayerHand(j).Cards(1).Value = PlayerHand(j + 1).Cards(1).Value Then
-                    System.Diagnostics.Debugger.Break()
-                End If
+            ' Each hole card of player i against both hole cards of every later player.
+            For j = i + 1 To NoPlayers
+                For k = 0 To 1
+                    If PlayerHand(i).Cards(k).Suit = PlayerHand(j).Cards(0).Suit And _
+                            PlayerHand(i).Cards(k).Value = PlayerHand(j).Cards(0).Value Then
+                        System.Diagnostics.Debugger.Break()
+                    End If
+                    If PlayerHand(i).Cards(k).Suit = PlayerHand(j).Cards(1).Suit And _
+                            PlayerHand(i).Cards(k).Value = PlayerHand(j).Cards(1).Value Then
+                        System.Diagnostics.Debugger.Break()
+                    End If
+                Next
             Next
             If PlayerHand(i).Cards(0).Suit = Flop1Card.Suit And PlayerHand(i).Cards(0).Value = Flop1Card.Value Then System.Diagnostics.Debugger.Break()
             If PlayerHand(i).Cards(1).Suit = Flop1Card.Suit And PlayerHand(i).Cards(1).Value = Flop1Card.Value Then System.Diagnostics.Debugger.Break()

@@ -391,12 +391,13 @@ Module PostFlop
                 For ctr = CardValue.HighAce To CardValue.Two Step -1
                     'Kickers Are if the have a card in hand the other doesn't have
                     ' but lose out to a the higher pair
-                    If HandCounter1(ctr) > 0 And HandCounter2(ctr) < 1 AndAlso HandCounter1(ctr) < 2 Then Return -1
-                    ' Two pair plays one kicker. After the unmatched checks, a single card both
-                    ' hands hold at this value ends the search as a push.
-                    If HandCounter2(ctr) > 0 And HandCounter1(ctr) < 1 AndAlso HandCounter2(ctr) < 2 Then Return 1
+                    If HandCounter1(ctr) > 0 And HandCounter2(ctr) < 1 Then Return -1
+                    ' Two pair plays one kicker, and a third pair can be it. After the unmatched
+                    ' checks, a value both hands hold outside the two pairs ends the search as a
+                    ' push.
+                    If HandCounter2(ctr) > 0 And HandCounter1(ctr) < 1 Then Return 1
                     'If you get here this means that we are both the same
-                    If HandCounter2(ctr) > 0 And HandCounter1(ctr) > 0 And HandCounter1(ctr) < 2 Then Return 0
+                    If HandCounter2(ctr) > 0 And HandCounter1(ctr) > 0 And ctr <> TwoPairsHand1b And ctr <> PairsHand1 Then Return 0
                 Next ctr
                 'No Kicker found then this ends in a push
             Case PostFlop.THREEOFAKIND
@@ -502,7 +503,7 @@ Module PostFlop
                 'Now that we have calculated the suit in which we have a flush
                 'It's time to figure the highest value flush
                 'First decalre aces as high card (14) highace
-                For ctr = 0 To 1
+                For ctr = 0 To 6
                     ' Aces become 14 for this comparison so an ace beats a King. hand1 and hand2
                     ' are the caller's arrays, so the change is seen outside until it is undone
                     ' below.
@@ -514,25 +515,30 @@ Module PostFlop
                     End If
                 Next ctr
                 'Check the High card first to the low and then the low card to high
-                If hand1(0).Suit = FlushSuit Then Flush1 = hand1(0).Value
-                ' Flush1 ends as the higher of the first two cards that are in the flush suit, and
-                ' stays 0 if neither is.
-                If hand1(1).Suit = FlushSuit And hand1(1).Value > hand1(0).Value And hand1(0).Suit = FlushSuit Then Flush1 = hand1(1).Value
-                If hand1(1).Suit = FlushSuit And hand1(0).Suit <> FlushSuit Then Flush1 = hand1(1).Value
-                'Same operation on second hand
-                If hand2(0).Suit = FlushSuit Then Flush2 = hand2(0).Value
-                If hand2(1).Suit = FlushSuit And hand2(1).Value > hand2(0).Value And hand2(0).Suit = FlushSuit Then Flush2 = hand2(1).Value
-                If hand2(1).Suit = FlushSuit And hand2(0).Suit <> FlushSuit Then Flush2 = hand2(1).Value
+                ' The counters are refilled with the cards of the flush suit alone, board cards
+                ' included, and the five highest of them play.
+                For ctr = 1 To 14
+                    HandCounter1(ctr) = 0
+                    HandCounter2(ctr) = 0
+                Next ctr
+                For ctr = 0 To 6
+                    If hand1(ctr).Suit = FlushSuit Then HandCounter1(hand1(ctr).Value) = HandCounter1(hand1(ctr).Value) + 1
+                    If hand2(ctr).Suit = FlushSuit Then HandCounter2(hand2(ctr).Value) = HandCounter2(hand2(ctr).Value) + 1
+                Next ctr
                 'Change back the HIGHACE
-                For ctr = 0 To 1
+                For ctr = 0 To 6
                     ' Aces go back to 1. Nothing returns between the change and here, so no ace is
                     ' left at 14.
                     If hand1(ctr).Value = CardValue.HighAce Then hand1(ctr).Value = CardValue.Ace
                     If hand2(ctr).Value = CardValue.HighAce Then hand2(ctr).Value = CardValue.Ace
                 Next ctr
                 'Now we show the card
-                If Flush1 > Flush2 Then Return -1
-                If Flush2 > Flush1 Then Return 1
+                ' Flush1 counts the flush cards already compared; equal top five are a push.
+                For ctr = CardValue.HighAce To CardValue.Two Step -1
+                    If Flush1 < 5 And HandCounter1(ctr) > HandCounter2(ctr) Then Return -1
+                    If Flush1 < 5 And HandCounter2(ctr) > HandCounter1(ctr) Then Return 1
+                    Flush1 = Flush1 + HandCounter1(ctr)
+                Next ctr
             Case PostFlop.FULLHOUSE
                 'Lets check for the three of a kind
                 PairsHand1 = 0
@@ -555,20 +561,23 @@ Module PostFlop
                         End If
                     End If
                 Next ctr
-                If TwoPairsHand1b > TwoPairsHand2b Then Return -1
-                If TwoPairsHand2b > TwoPairsHand1b Then Return 1
+                ' The higher trips of each hand decide first.
+                If Math.Max(PairsHand1, TwoPairsHand1b) > Math.Max(PairsHand2, TwoPairsHand2b) Then Return -1
+                If Math.Max(PairsHand2, TwoPairsHand2b) > Math.Max(PairsHand1, TwoPairsHand1b) Then Return 1
                 'Lets check for the pair now in case we got a tripple hand
                 If TwoPairsHand1b > 0 And TwoPairsHand2b > 0 Then
                     If PairsHand1 > PairsHand2 Then Return -1
                     If PairsHand2 > PairsHand1 Then Return 1
                 End If
                 'Now lets check for pair
+                ' Both hands hold the same top trips here, kept in TwoPairsHand1b.
+                TwoPairsHand1b = Math.Max(PairsHand1, TwoPairsHand1b)
                 PairsHand1 = 0
                 PairsHand2 = 0
                 For ctr = CardValue.Two To CardValue.HighAce
-                    ' This picks the highest value holding either a pair or trips.
-                    If HandCounter1(ctr) = 2 Or HandCounter1(ctr) = 3 Then PairsHand1 = ctr
-                    If HandCounter2(ctr) = 2 Or HandCounter2(ctr) = 3 Then PairsHand2 = ctr
+                    ' This picks the highest value, the top trips aside, holding a pair or trips.
+                    If (HandCounter1(ctr) = 2 Or HandCounter1(ctr) = 3) And ctr <> TwoPairsHand1b Then PairsHand1 = ctr
+                    If (HandCounter2(ctr) = 2 Or HandCounter2(ctr) = 3) And ctr <> TwoPairsHand1b Then PairsHand2 = ctr
                 Next ctr
                 If PairsHand1 > PairsHand2 Then Return -1 'If 3 of a kind is the same then this will be the better pair
                 If PairsHand2 > PairsHand1 Then Return 1

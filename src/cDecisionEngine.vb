@@ -186,6 +186,7 @@ Public Class cDecisionEngine
 
             rs.Close()
         Catch ex As Exception
+            rs.Close()
             MsgBox("There was an error in reading the file settings.txt." & vbCrLf & _
             "You may need to re-install CardShark2", , "File error")
             ' Values read before the failure stay in place, and the rest keep their earlier
@@ -197,9 +198,9 @@ Public Class cDecisionEngine
     Public Function AdjdWinPercent(ByVal WinPercent As Double, ByVal AdjPosition As Double, _
     ByVal AdjLimpers As Double, ByVal AdjRaisers As Double, ByVal AdjReRaisers As Double, _
     ByVal AdjTblPlay As Double, ByVal AdjAggBar As Double)
-        ' Each factor scales the percentage, e.g. 0.30 × 1.10 × 0.90 × 1 × 1 × 1 = 0.297. Any
+        ' Each factor scales the percentage, e.g. 0.30 × 1.10 × 0.90 × 1 × 1 × 1 × 1 = 0.297. Any
         ' factor of 0 makes the result 0.
-        Return WinPercent * AdjPosition * AdjLimpers * AdjRaisers * AdjTblPlay * AdjAggBar
+        Return WinPercent * AdjPosition * AdjLimpers * AdjRaisers * AdjReRaisers * AdjTblPlay * AdjAggBar
     End Function
 
     ''' <summary>
@@ -217,7 +218,9 @@ Public Class cDecisionEngine
                 Dim dec As Single = 2.75 - (0.268 * WinOdds) + (0.172 * PotOdds)
                 ' The score above falls as WinOdds grows and rises with PotOdds. For example,
                 ' WinOdds 3 and PotOdds 5 give 2.75 - 0.804 + 0.86 = 2.806, which is a Raise.
-                Select Case frmStd.Player(0).Position
+                ' After the flop the big blind is read as a late seat.
+                Select Case IIf(frmMain.NewHand.HandStatus > Hand.Status.PreFlop And frmStd.Player(0).Position = PlayerPosition.BigBlind, _
+                        PlayerPosition.Late, frmStd.Player(0).Position)
                     ' Positions above 1 or the small blind count as late.
                     Case Is > 1, PlayerPosition.SmBlind 'Position is not early so play more hands
                         Select Case dec
@@ -357,7 +360,9 @@ Public Class cDecisionEngine
                                 decn = cPlayer.DecisionType.Fold
                         End Select
                 End Select
-                Select Case frmStd.Player(0).Position
+                ' After the flop the big blind is read as a late seat.
+                Select Case IIf(frmMain.NewHand.HandStatus > Hand.Status.PreFlop And frmStd.Player(0).Position = PlayerPosition.BigBlind, _
+                        PlayerPosition.Late, frmStd.Player(0).Position)
                     ' Late positions keep the table's choice, except that a call becomes a fold
                     ' once the pot has been raised or raisers are counted.
                     Case Is > 1, PlayerPosition.SmBlind

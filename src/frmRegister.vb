@@ -27,6 +27,11 @@ Public Class frmRegister
             ' New returns only after the user closes the prompt.
             Me.ShowDialog()
         End If
+        RegRegistrationKey.Close()
+        RegSettingsKey.Close()
+        RegProgInfoKey.Close()
+        RegInfoKey.Close()
+        RegKey.Close()
     End Sub
 
     Private Sub frmRegister_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -55,6 +60,11 @@ Public Class frmRegister
 
         ' Set before launching, so later starts skip the prompt even if the helper fails to start.
         RegSettingsKey.SetValue("Registered", "true")
+        RegRegistrationKey.Close()
+        RegSettingsKey.Close()
+        RegProgInfoKey.Close()
+        RegInfoKey.Close()
+        RegKey.Close()
 
         ' Shell does not wait for the helper, which must sit beside this executable.
         PID = Shell(StartupPath & "\RegisterCS2.exe", AppWinStyle.Hide)

@@ -88,6 +88,8 @@ Partial Public Class frmStandard
             For i = 1 To 9
                 btnActiveOppsButtons(i).Enabled = True
             Next
+            ' A new hand has no count still to act until one is chosen.
+            Player(0).NoYet2Bet = -1
         End If
 
         ' Street changes clear only the Yet2Bet and pan1/pan2 buttons. The active-opponent panels

@@ -47,6 +47,17 @@ Partial Public Class frmStandard : Inherits System.Windows.Forms.Form
         Dim i As Integer
         Dim j As Integer
 
+        ' The check comes before the reset below, so a click while computing leaves the count
+        ' highlighted.
+        If frmMain.Computing Then
+            'Not ready for entry if already processing.
+            frmMain.lblErrorInfo.Text = "One moment please"
+            frmMain.tmrErrorMessage.Enabled = True
+            Return
+        Else
+            frmMain.lblDecision.Text = ""
+        End If
+
         'First, reset all Active Opps colors to black.
         btnActiveOpps1.ForeColor = System.Drawing.Color.Black
         btnActiveOpps1.Font = New System.Drawing.Font(btnBet1.Font, FontStyle.Regular)
@@ -66,17 +77,6 @@ Partial Public Class frmStandard : Inherits System.Windows.Forms.Form
         btnActiveOpps8.Font = New System.Drawing.Font(btnBet1.Font, FontStyle.Regular)
         btnActiveOpps9.ForeColor = System.Drawing.Color.Black
         btnActiveOpps9.Font = New System.Drawing.Font(btnBet1.Font, FontStyle.Regular)
-
-        ' The check comes after the reset above, so a click while computing leaves no count
-        ' highlighted.
-        If frmMain.Computing Then
-            'Not ready for entry if already processing.
-            frmMain.lblErrorInfo.Text = "One moment please"
-            frmMain.tmrErrorMessage.Enabled = True
-            Return
-        Else
-            frmMain.lblDecision.Text = ""
-        End If
 
         'Set active players
         sender.forecolor = Color.Firebrick
@@ -451,6 +451,7 @@ Partial Public Class frmStandard : Inherits System.Windows.Forms.Form
         '39 is the incremental height of one section
 
         panSection(SectionNo).Height = btnSectionRollups(SectionNo).Height
+        panSection(SectionNo).BackgroundImage.Dispose()
         panSection(SectionNo).BackgroundImage = Nothing
         Dim i As Integer
         For i = SectionNo + 1 To 5

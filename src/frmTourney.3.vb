@@ -99,6 +99,8 @@ Partial Public Class frmTourney
             For i = 1 To 9
                 btnActiveOppsButtons(i).Enabled = True
             Next
+            ' A new hand has no count still to act until one is chosen.
+            Player(0).NoYet2Bet = -1
         End If
         ' A new street resets the bet panels but not panActive, so the active opponent choice
         ' survives.
@@ -412,6 +414,14 @@ Partial Public Class frmTourney
         Dim iLoopCounter As Integer
         Dim j As Integer
 
+        ' The clicked count is not recorded while the main form is computing, and the buttons
+        ' keep their highlight.
+        If frmMain.Computing Then
+            frmMain.lblErrorInfo.Text = "One moment please"
+            frmMain.tmrErrorMessage.Enabled = True
+            Exit Sub
+        End If
+
         ' default the buttons ForeColor property 
         btnActiveOpps1.ForeColor = Color.Black
 
@@ -448,14 +458,6 @@ Partial Public Class frmTourney
         btnActiveOpps9.ForeColor = Color.Black
 
         btnActiveOpps9.Font = New Font(btnLimpers1.Font, FontStyle.Regular)
-
-        ' At this point every opponent button is already unhighlighted, and the clicked count is
-        ' not recorded while the main form is computing.
-        If frmMain.Computing Then
-            frmMain.lblErrorInfo.Text = "One moment please"
-            frmMain.tmrErrorMessage.Enabled = True
-            Exit Sub
-        End If
 
         'Clear the label
         frmMain.lblDecision.Text = ""
@@ -585,8 +587,9 @@ Partial Public Class frmTourney
     Private Sub btnWon_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
         btnWon.Click
         'set the Player's object properties
-        Player(0).MyChips = CInt(cmbMyChips.Text)
-        Player(0).OppChips = CInt(cmbMaxOppChips.Text)
+        ' A stack still showing its placeholder is recorded as 0.
+        Player(0).MyChips = CInt(IIf(IsNumeric(cmbMyChips.Text), cmbMyChips.Text, 0))
+        Player(0).OppChips = CInt(IIf(IsNumeric(cmbMaxOppChips.Text), cmbMaxOppChips.Text, 0))
         Player(0).TblAggression = CByte((barTablePlay.Value))
         Player(0).PlayerAggression = CByte((barAggBar.Value))
 
@@ -617,8 +620,9 @@ Partial Public Class frmTourney
 
         'set the Player's object properties
         'what if player folds?
-        Player(0).MyChips = CInt(cmbMyChips.Text)
-        Player(0).OppChips = CInt(cmbMaxOppChips.Text)
+        ' A stack still showing its placeholder is recorded as 0.
+        Player(0).MyChips = CInt(IIf(IsNumeric(cmbMyChips.Text), cmbMyChips.Text, 0))
+        Player(0).OppChips = CInt(IIf(IsNumeric(cmbMaxOppChips.Text), cmbMaxOppChips.Text, 0))
         Player(0).TblAggression = CByte((barTablePlay.Value))
         Player(0).PlayerAggression = CByte((barAggBar.Value))
 

@@ -18,8 +18,9 @@ Partial Public Class frmTourney
 
         ' The latest inputs are copied into the player before the hand is logged, so the stored
         ' row holds them.
-        Player(0).MyChips = CInt(cmbMyChips.Text)
-        Player(0).OppChips = CInt(cmbMaxOppChips.Text)
+        ' A stack still showing its placeholder is recorded as 0.
+        Player(0).MyChips = CInt(IIf(IsNumeric(cmbMyChips.Text), cmbMyChips.Text, 0))
+        Player(0).OppChips = CInt(IIf(IsNumeric(cmbMaxOppChips.Text), cmbMaxOppChips.Text, 0))
         Player(0).TblAggression = barTablePlay.Value
         Player(0).PlayerAggression = barAggBar.Value
 
@@ -347,6 +348,7 @@ Partial Public Class frmTourney
         ' height, or lower panels drift.
         panSection(SectionNo).Height = btnSectionRollups(SectionNo).Height
 
+        panSection(SectionNo).BackgroundImage.Dispose()
         panSection(SectionNo).BackgroundImage = Nothing
 
         ' Later sections move up by the same amount both forms shrink.
@@ -377,11 +379,11 @@ Partial Public Class frmTourney
         End If
 
         If SectionNo = 2 Then
-            panSection(SectionNo).BackgroundImage = Image.FromFile(Application.StartupPath + "/media/BetToMeFrame.bmp")
+            panSection(SectionNo).BackgroundImage = Image.FromFile(Application.StartupPath + "/media/TourneyChipFrame.bmp")
         End If
 
         If SectionNo = 3 Then
-            panSection(SectionNo).BackgroundImage = Image.FromFile(Application.StartupPath + "/media/PotFrame.bmp")
+            panSection(SectionNo).BackgroundImage = Image.FromFile(Application.StartupPath + "/media/TourneyBlindsFrame.bmp")
         End If
 
         If SectionNo = 4 Then

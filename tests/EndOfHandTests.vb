@@ -44,10 +44,12 @@ Public Class EndOfHandTests
         fTourney.cmbMyChips.Text = "900"
         fTourney.cmbMaxOppChips.Text = "3000"
         fTourney.btnFolded.PerformClick()
+        AddCards("9C9D")
+        fTourney.btnWon.PerformClick()
 
         Dim Rows As List(Of Dictionary(Of String, Object)) = HistoryRows("tblTourneyHistory")
-        Dim Lost As Dictionary(Of String, Object) = Rows(Rows.Count - 2)
-        Assert.Equal(Before + 2, Rows.Count)
+        Dim Lost As Dictionary(Of String, Object) = Rows(Rows.Count - 3)
+        Assert.Equal(Before + 3, Rows.Count)
         Assert.Equal("Lost", Lost("Outcome"))
         Assert.Equal(13L, Lost("HC1Value"))
         Assert.Equal(2L, Lost("NoPlayersAtPreFlop"))
@@ -55,10 +57,12 @@ Public Class EndOfHandTests
         Assert.Equal(2400L, Lost("OppChips"))
         Assert.Equal(4L, Lost("TblAggression"))
         Assert.Equal(6L, Lost("PlayerAggression"))
-        Assert.Equal("Folded", Rows(Rows.Count - 1)("Outcome"))
+        Assert.Equal("Folded", Rows(Rows.Count - 2)("Outcome"))
+        Assert.Equal(900L, Rows(Rows.Count - 2)("MyChips"))
+        ' Won on the next hand, with the opponent's stack still at its placeholder.
         Assert.Equal(900L, Rows(Rows.Count - 1)("MyChips"))
-        Assert.Equal("900", fTourney.cmbMyChips.Text)
-        Assert.Equal("Opp Stack", fTourney.cmbMaxOppChips.Text)
+        Assert.Equal(0L, Rows(Rows.Count - 1)("OppChips"))
+        Assert.Equal("My Stack", fTourney.cmbMyChips.Text)
         Assert.Null(Window.Card1)
     End Sub
 

@@ -46,4 +46,15 @@ Public Class HandRankingTests
         Assert.Equal(0, Compare("AS KH 2D 5C 9S JH 3D", "AD KC 2D 5C 9S JH 3D"))
     End Sub
 
+    <Fact>
+    Public Sub TieBreaksReadTheBoardAsWellAsTheHoleCards()
+        ' Full houses: the trips first, then the best pair, lower trips included.
+        Assert.Equal(-1, Compare("KS KH KD 5C 5S 2H 3D", "QS QH QD AC AS 2C 3C"))
+        Assert.Equal(-1, Compare("QS 5H 7S 7H 7D QC 2D", "2S 2H 7S 7H 7D QC 2D"))
+        ' A flush on the board alone is shared, whoever holds a low card of its suit.
+        Assert.Equal(0, Compare("AS 4C 3H 5H 9H JH KH", "2H 4D 3H 5H 9H JH KH"))
+        ' With equal two pair a third pair can be the kicker.
+        Assert.Equal(-1, Compare("5C 5D KS KH 9S 9H 4D", "3C 2D KS KH 9S 9H 4D"))
+    End Sub
+
 End Class

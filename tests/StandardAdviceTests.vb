@@ -21,7 +21,7 @@ Public Class StandardAdviceTests
 
         Assert.Equal("# Active Opponents?", NoOpponentsPrompt)
         Assert.Equal(PlayerPosition.Late, frmStd.Player(0).Position)
-        Assert.Equal((0.156 * 1.1).ToString("P1"), Adjusted)
+        Assert.Equal((0.154 * 1.1).ToString("P1"), Adjusted)
         Assert.Equal("RAISE /  CALL RAISE", Raise)
         Assert.Equal("CALL", Call4Raisers)
         Assert.Equal("3.3", frmStd.txtPotOdds.Text)
@@ -54,6 +54,7 @@ Public Class StandardAdviceTests
         Assert.Equal(0.55, Engine.ReRaisers(4))
         Assert.Equal(1.0, Engine.TblPlay(4))
         Assert.Equal(1.15, Engine.AggBar(7))
+        Assert.Equal(0.25, Engine.AdjdWinPercent(0.5, 1, 1, 1, 0.5, 1, 1))
     End Sub
 
     <Fact>
@@ -68,12 +69,18 @@ Public Class StandardAdviceTests
         Dim Raised As cPlayer.DecisionType = frmStd.DecEngine.Decision(5.0!, 1.0!)
         User.Position = PlayerPosition.Early
         Dim Early As cPlayer.DecisionType = frmStd.DecEngine.Decision(5.0!, 1.0!)
+        User.Position = PlayerPosition.BigBlind
+        Window.NewHand.HandStatus = Hand.Status.Flop
+        Dim BigBlindAfterFlop As cPlayer.DecisionType = frmStd.DecEngine.Decision(5.0!)
+        Dim BigBlindAfterFlopWithPotOdds As cPlayer.DecisionType = frmStd.DecEngine.Decision(5.0!, 1.0!)
         User.Position = PlayerPosition.NotSelected
 
         Assert.Equal(cPlayer.DecisionType.Check, NoPotOdds)
         Assert.Equal(cPlayer.DecisionType.Check, WithPotOdds)
         Assert.Equal(cPlayer.DecisionType.Fold, Raised)
         Assert.Equal(cPlayer.DecisionType.CallBet, Early)
+        Assert.Equal(cPlayer.DecisionType.Fold, BigBlindAfterFlop)
+        Assert.Equal(cPlayer.DecisionType.CallBet, BigBlindAfterFlopWithPotOdds)
         Assert.Equal(cPlayer.DecisionType.NoDecision, frmStd.DecEngine.Decision(5.0!, 1.0!))
     End Sub
 

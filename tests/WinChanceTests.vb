@@ -7,6 +7,7 @@ Public Class WinChanceTests
         frmStd.btnActiveOpps1.PerformClick()
         Dim AcesAgainstOne As Single = frmStd.Player(0).WinPercent
         Dim Shown As String = Window.lblWinPercent.Text
+        Dim OddsShown As String = frmStd.txtWinOdds.Text
         frmStd.btnActiveOpps5.PerformClick()
         Dim AcesAgainstFive As Single = frmStd.Player(0).WinPercent
         frmStd.btnWon.PerformClick()
@@ -15,6 +16,7 @@ Public Class WinChanceTests
 
         Assert.InRange(AcesAgainstOne, 0.84, 0.87)
         Assert.Equal(AcesAgainstOne.ToString("P1"), Shown)
+        Assert.Equal(CSng(1 / AcesAgainstOne - 1).ToString("F1"), OddsShown)
         Assert.InRange(AcesAgainstFive, 0.45, AcesAgainstOne - 0.2)
         Assert.InRange(frmStd.Player(0).WinPercent, 0.33, 0.38)
     End Sub
