@@ -138,9 +138,6 @@ Friend Module CalcOdds
                 ' A fraction from 0 to 1: 1200 wins in 4000 deals gives 0.3, shown by "P1" as 30.0
                 ' percent.
                 frmStd.Player(0).WinPercent = CSng((NoWins/iNoIterations)) 
-                ' Odds against winning: a win fraction of 0.25 gives 1 / 0.25 - 1 = 3, shown as
-                ' 3.0. Both branches and the stored odds set WinOdds again below.
-                frmStd.Player(0).WinOdds = CSng(((1/(NoWins/iNoIterations)) - 1)) 
             Else
                 fTourney.Player(0).WinPercent = CSng(NoWins/iNoIterations)
             End If
@@ -164,6 +161,8 @@ Friend Module CalcOdds
                 frmMain.lblDecision.Text = ""
             End If
         End If
+        ' Odds against winning, for the stored odds and the random deals alike: a win fraction of
+        ' 0.25 gives 1 / 0.25 - 1 = 3, shown as 3.0.
         If frmMain.StandardMod Then
             frmStd.Player(0).WinOdds = CSng(1 / frmStd.Player(0).WinPercent - 1)
             frmStd.txtWinOdds.Text = frmStd.Player(0).WinOdds.ToString("F1")

@@ -209,6 +209,9 @@ Public Class cDecisionEngine
     Public Function Decision(ByVal WinOdds As Single, Optional ByVal PotOdds As Single = 0) As cPlayer.DecisionType
         'This function will decide on a decision to make based on the win odds, pot odds
         'and the position of the decision maker.
+        ' After the flop the big blind is read as a late seat.
+        Dim Seat As PlayerPosition = IIf(frmMain.NewHand.HandStatus > Hand.Status.PreFlop And _
+            frmStd.Player(0).Position = PlayerPosition.BigBlind, PlayerPosition.Late, frmStd.Player(0).Position)
         Select Case PotOdds
             ' Pot odds of 0 or below, including the default when the argument is omitted, use the
             ' per-player table under Case Else instead.
@@ -218,9 +221,7 @@ Public Class cDecisionEngine
                 Dim dec As Single = 2.75 - (0.268 * WinOdds) + (0.172 * PotOdds)
                 ' The score above falls as WinOdds grows and rises with PotOdds. For example,
                 ' WinOdds 3 and PotOdds 5 give 2.75 - 0.804 + 0.86 = 2.806, which is a Raise.
-                ' After the flop the big blind is read as a late seat.
-                Select Case IIf(frmMain.NewHand.HandStatus > Hand.Status.PreFlop And frmStd.Player(0).Position = PlayerPosition.BigBlind, _
-                        PlayerPosition.Late, frmStd.Player(0).Position)
+                Select Case Seat
                     ' Positions above 1 or the small blind count as late.
                     Case Is > 1, PlayerPosition.SmBlind 'Position is not early so play more hands
                         Select Case dec
@@ -360,9 +361,7 @@ Public Class cDecisionEngine
                                 decn = cPlayer.DecisionType.Fold
                         End Select
                 End Select
-                ' After the flop the big blind is read as a late seat.
-                Select Case IIf(frmMain.NewHand.HandStatus > Hand.Status.PreFlop And frmStd.Player(0).Position = PlayerPosition.BigBlind, _
-                        PlayerPosition.Late, frmStd.Player(0).Position)
+                Select Case Seat
                     ' Late positions keep the table's choice, except that a call becomes a fold
                     ' once the pot has been raised or raisers are counted.
                     Case Is > 1, PlayerPosition.SmBlind
