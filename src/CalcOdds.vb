@@ -1,5 +1,4 @@
 Option Explicit On
-Imports VB = Microsoft.VisualBasic
 ''' <summary>
 ''' Estimates the player's chance of winning, from stored odds before the flop and from repeated
 ''' random deals after it.
@@ -179,20 +178,12 @@ Friend Module CalcOdds
     ''' remain, or the search never ends.
     ''' </summary>
     Public Function SelectNextCard()
-        Dim NewNumberI, NewNumberJ As Integer
-        Dim TimeLoopCtr As Integer
-        Dim r As New Random(System.DateTime.Now.Ticks Mod Integer.MaxValue)
+        Dim NewNumberI As Integer
         Do
             ' The upper bound is exclusive, so the index runs from 0 to 51.
             NewNumberI = rnd.Next(0, 52)
             Do Until frmMain.NewDeck.Card(NewNumberI).AlreadyDealt = False 
-                TimeLoopCtr += 1
                 NewNumberI = rnd.Next(0, 52)
-                NewNumberJ = NewNumberI
-                If NewNumberJ = NewNumberI Then
-                    NewNumberJ += 1
-                    If NewNumberJ > 51 Then NewNumberJ = 0
-                End If
             Loop
             frmMain.NewDeck.Card(NewNumberI).AlreadyDealt = True
             Return frmMain.NewDeck.Card(NewNumberI)

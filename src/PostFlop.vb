@@ -257,7 +257,6 @@ Module PostFlop
         Dim StraightHand2 As Integer
         Dim FlushSuit As Integer
         Dim Flush1 As Integer
-        Dim Flush2 As Integer
         Dim SpadeCtr As Integer
         Dim HeartsCtr As Integer
         Dim ClubsCtr As Integer

@@ -17,8 +17,6 @@ Partial Public Class frmStandard
         VScroll = False
         HScroll = False
 
-        Dim screenwidth As Integer = Screen.PrimaryScreen.WorkingArea.Height
-        Dim screenheight As Integer = Screen.PrimaryScreen.WorkingArea.Width
         ' Sizes come from the main form's client area. With a client height of 800, this gives
         ' Height 504 and puts Top 356 below the main form's top.
         Height = frmMain.ClientSize.Height * 0.63

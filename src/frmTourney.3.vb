@@ -1,5 +1,3 @@
-Imports ADODB
-
 Partial Public Class frmTourney
     Inherits System.Windows.Forms.Form
 
@@ -13,9 +11,6 @@ Partial Public Class frmTourney
         Me.AutoScroll = False
         Me.VScroll = False
         Me.HScroll = False
-
-        Dim iHeight As Integer = System.Windows.Forms.Screen.PrimaryScreen.WorkingArea.Height
-        Dim iWidth As Integer = System.Windows.Forms.Screen.PrimaryScreen.WorkingArea.Width
 
         ' Placed as a band over the main form. For a client height of 800 this gives height 504
         ' and a top 356 below the main form's top, rounded to whole pixels.

@@ -1,8 +1,3 @@
-Imports CrystalDecisions.CrystalReports.Engine
-Imports CrystalDecisions.Shared
-Imports System.Resources
-
-
 Partial Public Class frmTourney
     Inherits System.Windows.Forms.Form
 
