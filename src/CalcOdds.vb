@@ -25,7 +25,7 @@ Friend Module CalcOdds
         Dim ts As TimeSpan
         Dim iNoIterations As Integer
         Dim strSuited As String = "No"
-        Dim iLoopCount As Integer
+        Dim iDealResult As Integer
 
         ' An opponent count of -1 means none has been set, so nothing is computed and no label
         ' changes.
@@ -55,13 +55,12 @@ Friend Module CalcOdds
             If frmMain.Card1.Suit = frmMain.Card2.Suit Then
                 strSuited = "Yes"
             End If
-            ' Declared As Object so p.WP binds late, which needs Option Strict off in this file.
-            Dim p As Object = _
+            Dim p As cWinPercent = _
                 New cWinPercent(CByte(frmMain.Card1.Value), CByte(frmMain.Card2.Value), strSuited, frmMain.NewHand.ActivePlayers)
             If frmMain.StandardMod Then
-                frmStd.Player(0).WinPercent = CSng(p.WP)
+                frmStd.Player(0).WinPercent = p.WP
             Else
-                fTourney.Player(0).WinPercent = CSng(p.WP)
+                fTourney.Player(0).WinPercent = p.WP
             End If
         Else
             ' Hole cards go in Cards(0) and Cards(1) and the board in Cards(2) to Cards(6). Known
@@ -105,10 +104,10 @@ Friend Module CalcOdds
                 ' cards.
                 If IsNothing(Flop1Card) Or IsNothing(Flop2Card) Or IsNothing(Flop3Card) Then DealFlop()
                 If IsNothing(TurnCard) Then
-                    TurnCard = CType(SelectNextCard(), Card)
+                    TurnCard = SelectNextCard()
                 End If
                 If IsNothing(RiverCard) Then
-                    RiverCard = CType(SelectNextCard(), Card)
+                    RiverCard = SelectNextCard()
                 End If
                 ' Opponents draw their hole cards only after the board is dealt, from what is left
                 ' in the deck.
@@ -116,10 +115,10 @@ Friend Module CalcOdds
                 DealTableCards(NoPlayers)
                 ' The result is -1 for an outright win, 0 for a tie with no opponent ahead, and 1
                 ' when an opponent wins.
-                iLoopCount = CInt(DetermineHandValues(NoPlayers))
+                iDealResult = DetermineHandValues(NoPlayers)
                 ' Ties count as wins here and are also tallied apart in NoTies.
-                If iLoopCount = -1 Or iLoopCount = 0 Then NoWins += 1
-                If iLoopCount = 0 Then NoTies += 1
+                If iDealResult = -1 Or iDealResult = 0 Then NoWins += 1
+                If iDealResult = 0 Then NoTies += 1
                 ' Cards dealt at random are cleared so the next pass draws them again; cards
                 ' entered by the user stay.
                 If IsNothing(frmMain.Flop1) Then Flop1Card = Nothing
@@ -177,7 +176,7 @@ Friend Module CalcOdds
     ''' Draws a random card not yet marked dealt and marks it. At least one undealt card must
     ''' remain, or the search never ends.
     ''' </summary>
-    Public Function SelectNextCard()
+    Public Function SelectNextCard() As Card
         Dim NewNumberI As Integer
         Do
             ' The upper bound is exclusive, so the index runs from 0 to 51.
@@ -194,9 +193,9 @@ Friend Module CalcOdds
     ''' </summary>
     Public Sub DealFlop()
         'deal a flop only if not already set
-        If IsNothing(Flop1Card) Then Flop1Card = CType(SelectNextCard(), Card)
-        If IsNothing(Flop2Card) Then Flop2Card = CType(SelectNextCard(), Card)
-        If IsNothing(Flop3Card) Then Flop3Card = CType(SelectNextCard(), Card)
+        If IsNothing(Flop1Card) Then Flop1Card = SelectNextCard()
+        If IsNothing(Flop2Card) Then Flop2Card = SelectNextCard()
+        If IsNothing(Flop3Card) Then Flop3Card = SelectNextCard()
     End Sub
 
     ''' <summary>
@@ -220,7 +219,7 @@ Friend Module CalcOdds
         Dim Player, Card As Byte
         For Player = 1 To NoPlayers
             For Card = 0 To 1
-                PlayerHand(Player).Cards(Card) = CType(SelectNextCard(), Card)
+                PlayerHand(Player).Cards(Card) = SelectNextCard()
             Next
         Next
     End Sub
@@ -270,8 +269,8 @@ Friend Module CalcOdds
     ''' <summary>
     ''' Every hand must hold all seven cards before this is called.
     ''' </summary>
-    Public Function DetermineHandValues(ByVal NoPlayers As Integer)
-        Dim HandResult, Winner As Short
+    Public Function DetermineHandValues(ByVal NoPlayers As Integer) As Short
+        Dim HandResult As Short
         Dim Player As Byte
         PlayerTied = False
         Hand(0) = PostFlop.HandValue(PlayerHand(0).Cards, 7)
@@ -279,11 +278,10 @@ Friend Module CalcOdds
             Hand(Player) = PostFlop.HandValue(PlayerHand(Player).Cards, 7)
             HandResult = PostFlop.CompareTwoHands(PlayerHand(0).Cards, _
                 PlayerHand(Player).Cards, Hand(0), Hand(Player))
-            Winner = HandResult
             ' A single opponent ahead makes the deal a loss, so the remaining opponents are not
             ' checked.
-            If Winner = 1 Then Return 1  'no point going on
-            If Winner = 0 Then PlayerTied = True
+            If HandResult = 1 Then Return 1  'no point going on
+            If HandResult = 0 Then PlayerTied = True
         Next
         ' A tie counts only when no opponent was ahead.
         If PlayerTied Then Return 0

@@ -172,7 +172,7 @@ Partial Public Class frmTourney
                     iChips = Math.Round(iChips / 100, 0) * 100
 
                     For i = -50 To 50
-                        j = Math.Max(iChips + (i * CInt(100)), 0)
+                        j = Math.Max(iChips + (i * 100), 0)
                         ' Zero and negative amounts are left out, so for 1500 the list runs from
                         ' 100 to 6500 after the exact amount.
                         If j > 0 Then cmbMyChips.Items.add(Format(j, "#,#00"))
@@ -208,7 +208,7 @@ Partial Public Class frmTourney
                     iChips = Math.Round(iChips / 100, 0) * 100
 
                     For i = -50 To 50
-                        j = Math.Max(iChips + (i * CInt(100)), 0)
+                        j = Math.Max(iChips + (i * 100), 0)
                         If j > 0 Then cmbMaxOppChips.Items.add(Format(j, "#,#00"))
                     Next
                     'set the default
@@ -263,7 +263,7 @@ Partial Public Class frmTourney
             ' The button array index equals the limper count, 0 to 4.
             If sender Is btnLimpersButtons(i) Then
                 ' set the object property
-                Player(0).NoLimpers = CByte(i)
+                Player(0).NoLimpers = i
                 ' The factor for this count multiplies win percent.
                 LimperAdj = DecEngine.Limpers(i)
             End If
@@ -332,15 +332,15 @@ Partial Public Class frmTourney
             ' The button array index equals the yet-to-bet count, 0 to 9.
             If sender Is btnYet2BetButtons(i) Then
                 ' set the object property
-                Player(0).NoYet2Bet = CByte(i)
-                NoYet2Bet = CByte(i)
+                Player(0).NoYet2Bet = i
+                NoYet2Bet = i
             End If
         Next
 
         ' Position depends on the active player count, so without one only a prompt is shown and
         ' pot odds are not updated.
         If frmMain.NewHand.ActivePlayers > 0 Then
-            Player(0).Position = CType(Player(0).GetPlayerPos(NoYet2Bet, CByte(frmMain.NewHand.ActivePlayers), frmMain.NewHand.HandStatus), PlayerPosition)
+            Player(0).Position = Player(0).GetPlayerPos(NoYet2Bet, frmMain.NewHand.ActivePlayers, frmMain.NewHand.HandStatus)
             ' Looked up after Position is set, since it is indexed by it.
             PosAdj = DecEngine.PosAdj(Player(0).Position)
             UpdatePotOdds()
@@ -388,7 +388,7 @@ Partial Public Class frmTourney
             ' The button array index equals the raiser count, 0 to 4.
             If sender Is btnRaisersButtons(i) Then
                 ' set the object property
-                Player(0).NoRaisers = CByte(i)
+                Player(0).NoRaisers = i
                 ' The factor for this count multiplies win percent.
                 RaisersAdj = DecEngine.Raisers(i)
             End If
@@ -585,8 +585,8 @@ Partial Public Class frmTourney
         ' A stack still showing its placeholder is recorded as 0.
         Player(0).MyChips = CInt(IIf(IsNumeric(cmbMyChips.Text), cmbMyChips.Text, 0))
         Player(0).OppChips = CInt(IIf(IsNumeric(cmbMaxOppChips.Text), cmbMaxOppChips.Text, 0))
-        Player(0).TblAggression = CByte((barTablePlay.Value))
-        Player(0).PlayerAggression = CByte((barAggBar.Value))
+        Player(0).TblAggression = barTablePlay.Value
+        Player(0).PlayerAggression = barAggBar.Value
 
         ' The record is written before ResetButtons because the reset replaces both stack combos'
         ' text with placeholders and clears the adjusters and decision.
@@ -618,8 +618,8 @@ Partial Public Class frmTourney
         ' A stack still showing its placeholder is recorded as 0.
         Player(0).MyChips = CInt(IIf(IsNumeric(cmbMyChips.Text), cmbMyChips.Text, 0))
         Player(0).OppChips = CInt(IIf(IsNumeric(cmbMaxOppChips.Text), cmbMaxOppChips.Text, 0))
-        Player(0).TblAggression = CByte((barTablePlay.Value))
-        Player(0).PlayerAggression = CByte((barAggBar.Value))
+        Player(0).TblAggression = barTablePlay.Value
+        Player(0).PlayerAggression = barAggBar.Value
 
         ' Written before ResetButtons, which overwrites the stack combos and clears the adjusters.
         WriteToDatabase(Hand.Outcome.Lost)

@@ -70,7 +70,7 @@ Partial Public Class frmTourney
                 ' Any raiser replaces the key number with 200, discarding the player and limper
                 ' multipliers above.
                 If Player(0).NoRaisers > 0 Then
-                    KeyNumber = CInt(200)
+                    KeyNumber = 200
                 End If
 
                 ' The table factor is 1.0 at bar value 4 and grows by 0.1 per step below it. For
@@ -148,7 +148,7 @@ Partial Public Class frmTourney
 
                 ' Same stack-to-blinds ratio as the key number, but not rounded. Values under 10
                 ' show one decimal; for example, 1400 / 150 shows 9.3.
-                Player(0).PotOdds = System.Math.Min(CInt(cmbMyChips.Text), CInt(cmbMaxOppChips.Text)) / CInt(SmallBlind * 3)
+                Player(0).PotOdds = System.Math.Min(CInt(cmbMyChips.Text), CInt(cmbMaxOppChips.Text)) / (SmallBlind * 3)
                 If Player(0).PotOdds < 10 Then
                     txtPotOdds.Text = Player(0).PotOdds.ToString("F1")
                 Else
