@@ -493,12 +493,11 @@ Module PostFlop
                     If hand1(ctr).Suit = Suit.Diamonds Then DiamondsCtr = DiamondsCtr + 1
                     If hand1(ctr).Suit = Suit.Clubs Then ClubsCtr = ClubsCtr + 1
                 Next ctr
-                ' The numbers 0 to 3 follow the Suit enum values. The suit is taken from hand1 and
-                ' used for both hands.
-                If SpadeCtr > 4 Then FlushSuit = 0
-                If HeartsCtr > 4 Then FlushSuit = 1
-                If DiamondsCtr > 4 Then FlushSuit = 2
-                If ClubsCtr > 4 Then FlushSuit = 3
+                ' The suit is taken from hand1 and used for both hands.
+                If SpadeCtr > 4 Then FlushSuit = Suit.Spades
+                If HeartsCtr > 4 Then FlushSuit = Suit.Hearts
+                If DiamondsCtr > 4 Then FlushSuit = Suit.Diamonds
+                If ClubsCtr > 4 Then FlushSuit = Suit.Clubs
                 'Now that we have calculated the suit in which we have a flush
                 'It's time to figure the highest value flush
                 'First decalre aces as high card (14) highace
@@ -516,7 +515,7 @@ Module PostFlop
                 'Check the High card first to the low and then the low card to high
                 ' The counters are refilled with the cards of the flush suit alone, board cards
                 ' included, and the five highest of them play.
-                For ctr = 1 To 14
+                For ctr = CardValue.Ace To CardValue.HighAce
                     HandCounter1(ctr) = 0
                     HandCounter2(ctr) = 0
                 Next ctr
@@ -613,11 +612,10 @@ Module PostFlop
                     If hand1(ctr).Suit = Suit.Diamonds Then DiamondsCtr2 = DiamondsCtr2 + 1
                     If hand1(ctr).Suit = Suit.Clubs Then ClubsCtr2 = ClubsCtr2 + 1
                 Next ctr
-                ' The numbers 0 to 3 follow the Suit enum values.
-                If SpadeCtr2 > 4 Then FlushSuit1 = 0
-                If HeartsCtr2 > 4 Then FlushSuit1 = 1
-                If DiamondsCtr2 > 4 Then FlushSuit1 = 2
-                If ClubsCtr2 > 4 Then FlushSuit1 = 3
+                If SpadeCtr2 > 4 Then FlushSuit1 = Suit.Spades
+                If HeartsCtr2 > 4 Then FlushSuit1 = Suit.Hearts
+                If DiamondsCtr2 > 4 Then FlushSuit1 = Suit.Diamonds
+                If ClubsCtr2 > 4 Then FlushSuit1 = Suit.Clubs
                 'the second hand
                 For ctr = 0 To 6
                     If hand2(ctr).Suit = Suit.Spades Then SpadeCtr2 = SpadeCtr2 + 1
@@ -625,12 +623,12 @@ Module PostFlop
                     If hand2(ctr).Suit = Suit.Diamonds Then DiamondsCtr2 = DiamondsCtr2 + 1
                     If hand2(ctr).Suit = Suit.Clubs Then ClubsCtr2 = ClubsCtr2 + 1
                 Next ctr
-                If SpadeCtr2 > 4 Then FlushSuit2 = 0
-                If HeartsCtr2 > 4 Then FlushSuit2 = 1
-                If DiamondsCtr2 > 4 Then FlushSuit2 = 2
-                If ClubsCtr2 > 4 Then FlushSuit2 = 3
+                If SpadeCtr2 > 4 Then FlushSuit2 = Suit.Spades
+                If HeartsCtr2 > 4 Then FlushSuit2 = Suit.Hearts
+                If DiamondsCtr2 > 4 Then FlushSuit2 = Suit.Diamonds
+                If ClubsCtr2 > 4 Then FlushSuit2 = Suit.Clubs
                 'Next reset the counter
-                For ctr = 1 To 14
+                For ctr = CardValue.Ace To CardValue.HighAce
                     HandCounter1(ctr) = 0
                     HandCounter2(ctr) = 0
                 Next ctr

@@ -1,5 +1,5 @@
 ''' <summary>
-''' PostFlop also uses these numbers 0 to 3 directly as flush suits.
+''' PostFlop keeps a flush suit as its number, 0 to 3.
 ''' </summary>
 Public Enum Suit
     Spades = 0

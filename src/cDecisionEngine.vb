@@ -222,8 +222,8 @@ Public Class cDecisionEngine
                 ' The score above falls as WinOdds grows and rises with PotOdds. For example,
                 ' WinOdds 3 and PotOdds 5 give 2.75 - 0.804 + 0.86 = 2.806, which is a Raise.
                 Select Case Seat
-                    ' Positions above 1 or the small blind count as late.
-                    Case Is > 1, PlayerPosition.SmBlind 'Position is not early so play more hands
+                    ' Seats after the big blind, and the small blind, count as late.
+                    Case Is > PlayerPosition.BigBlind, PlayerPosition.SmBlind 'Position is not early so play more hands
                         Select Case dec
                             Case Is > 3.5F
                                 Return cPlayer.DecisionType.ReRaise
@@ -364,7 +364,7 @@ Public Class cDecisionEngine
                 Select Case Seat
                     ' Late positions keep the table's choice, except that a call becomes a fold
                     ' once the pot has been raised or raisers are counted.
-                    Case Is > 1, PlayerPosition.SmBlind
+                    Case Is > PlayerPosition.BigBlind, PlayerPosition.SmBlind
                         If decn = cPlayer.DecisionType.CallBet Then
                             If frmMain.NewHand.RaisedPot = True Or frmStd.Player(0).NoRaisers > 0 Then
                                 Return cPlayer.DecisionType.Fold

@@ -644,15 +644,15 @@ Public Class frmRptCreator
     Public Function ConvertPosToNumber(ByVal value As String) As Integer
         Select Case value
             Case "Small Blind"
-                Return 0
+                Return PlayerPosition.SmBlind
             Case "Big Blind"
-                Return 1
+                Return PlayerPosition.BigBlind
             Case "Early"
-                Return 2
+                Return PlayerPosition.Early
             Case "Middle"
-                Return 3
+                Return PlayerPosition.Middle
             Case "Late"
-                Return 4
+                Return PlayerPosition.Late
         End Select
 
     End Function

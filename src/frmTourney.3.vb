@@ -487,7 +487,7 @@ Partial Public Class frmTourney
                 Player(0).NoPlayers = i
 
                 ' set the classes NoOpponents value
-                If (InitNoOpponents = -1) Or (frmMain.NewHand.HandStatus < 1) Then
+                If (InitNoOpponents = -1) Or (frmMain.NewHand.HandStatus < Hand.Status.Flop) Then
 
                     'intialize the original number of opp.  This is reset when a handstatus = 1
                     InitNoOpponents = i
@@ -496,7 +496,7 @@ Partial Public Class frmTourney
 
                 ' Once the hand has progressed, buttons up to the initial count are re-enabled, so
                 ' the count can be corrected but not raised above it.
-                If frmMain.NewHand.HandStatus > 0 Then
+                If frmMain.NewHand.HandStatus > Hand.Status.PreFlop Then
 
                     'Reset the buttons for subsequent entries
                     For iLoopCounter = 1 To InitNoOpponents
@@ -546,7 +546,7 @@ Partial Public Class frmTourney
                 End If
 
                 'New hand calculation
-                If frmMain.NewHand.HandStatus < 1 Then
+                If frmMain.NewHand.HandStatus < Hand.Status.Flop Then
                     ' Win percent is recalculated only before the flop stage, with both hole cards
                     ' present and a changed count.
                     If Not IsNothing(frmMain.Card1) And Not IsNothing(frmMain.Card2) And Not blnSameNumOpps Then
