@@ -313,7 +313,6 @@ Friend Module CalcOdds
     ''' </summary>
     Public Sub TestForDupes(ByVal NoPlayers As Integer)
         Dim i, j, k As Short
-        Dim Deck1 As New Deck
         For i = 0 To NoPlayers
             ' Each hole card of player i against both hole cards of every later player.
             For j = i + 1 To NoPlayers

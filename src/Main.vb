@@ -178,7 +178,7 @@ Public Class Main
                 AddHandler fTourney.KeyPress, AddressOf Main_KeyPress
             End If
             fTourney.Show()
-            fTourney.ShowAllTourneydSections()
+            fTourney.ShowAllTourneySections()
             btnMode.Text = "Standard Mode"
         End If
         lblDecision.Text = ""

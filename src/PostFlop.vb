@@ -262,7 +262,7 @@ Module PostFlop
         Dim ClubsCtr As Integer
         Dim DiamondsCtr As Integer
         Dim HandCounter2(14) As Short
-        Dim AceScound As Boolean
+        Dim HasAce2 As Boolean
         Dim ctr As Short
         Dim SpadeCtr2 As Integer
         Dim HeartsCtr2 As Integer
@@ -297,7 +297,7 @@ Module PostFlop
             'Second hand
             HandCounter2(hand2(ctr).Value) = HandCounter2(hand2(ctr).Value) + 1
             If hand2(ctr).Value = CardValue.Ace Then
-                AceScound = True
+                HasAce2 = True
                 HandCounter2(CardValue.HighAce) = HandCounter2(CardValue.HighAce) + 1
             End If
         Next ctr
@@ -451,7 +451,7 @@ Module PostFlop
                 Next ctr
                 'Now we need to account for the highace
                 'Check for a straight
-                If HasAce = True Or AceScound = True Then
+                If HasAce = True Or HasAce2 = True Then
                     ' An ace ends 10-J-Q-K-A at 14, which beats any straight ending at King or
                     ' lower, while A-2-3-4-5 ends at 5.
                     For ctr = CardValue.Two To CardValue.HighAce
@@ -648,7 +648,7 @@ Module PostFlop
                         HandCounter2(hand2(ctr).Value) = HandCounter2(hand2(ctr).Value) + 1
                         'Check for the aces
                         If hand2(ctr).Value = CardValue.Ace Then
-                            AceScound = True
+                            HasAce2 = True
                             HandCounter2(CardValue.HighAce) = HandCounter2(CardValue.HighAce) + 1
                         End If
                     End If
@@ -679,7 +679,7 @@ Module PostFlop
                     End If
                 Next ctr
                 'If not the trick is to see if we have a straight in our flush suit
-                If HasAce = True Or AceScound = True Then
+                If HasAce = True Or HasAce2 = True Then
                     ' An ace of the flush suit also ends a run at 14.
                     For ctr = CardValue.Two To CardValue.HighAce
                         'Now check the count of each card

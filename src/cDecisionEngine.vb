@@ -397,10 +397,10 @@ Public Class cDecisionEngine
     ''' This overload returns only AllIn, Check or Fold. Position is read from fTourney, and the
     ''' raiser count comes from the argument.
     ''' </summary>
-    Public Function Decision(ByVal KeyNUmber As Integer, ByVal WP As Double, ByVal NoRaisers As Integer) As cPlayer.DecisionType
+    Public Function Decision(ByVal KeyNumber As Integer, ByVal WP As Double, ByVal NoRaisers As Integer) As cPlayer.DecisionType
         'This function will decide on a decision to make based on the key number, win percentage
         'and the position of the decision maker.
-        Select Case KeyNUmber
+        Select Case KeyNumber
             ' The win percentage needed to go all in rises with the key number, from above 0.13 at
             ' 0 to 39 up to above 0.5 at 600 or more. For example, key 120 with WP 0.2 beats 0.195
             ' and goes all in.

@@ -48,14 +48,14 @@ Partial Public Class frmTourney
     Public Sub ResetButtons(ByVal AllButtons As Boolean, ByVal Folded As Boolean, _
                            ByVal HoleCards As Boolean, ByVal Flop As Boolean, ByVal Turn As Boolean, ByVal River As Boolean)
         Dim ctlControl As Control
-        Dim ctlGroupBoxes As Control
+        Dim ctlFormControl As Control
         Dim ctlButton As Control
 
         Dim i As Byte
 
         If AllButtons Then
             'Reset all of the betting structure buttons
-            For Each ctlGroupBoxes In Me.Controls
+            For Each ctlFormControl In Me.Controls
                 For Each ctlControl In Me.Controls
                     ' Panels are picked by name prefix only, so a renamed panel drops out of the
                     ' reset.
@@ -73,10 +73,10 @@ Partial Public Class frmTourney
                     End If
                 Next
 
-                If TypeOf ctlGroupBoxes Is System.Windows.Forms.Button Then
+                If TypeOf ctlFormControl Is System.Windows.Forms.Button Then
 
-                    ctlGroupBoxes.ForeColor = Color.Black
-                    ctlGroupBoxes.Font = New Font(btnLimpers1.Font, FontStyle.Regular)
+                    ctlFormControl.ForeColor = Color.Black
+                    ctlFormControl.Font = New Font(btnLimpers1.Font, FontStyle.Regular)
                 End If
 
             Next

@@ -364,7 +364,7 @@ Partial Public Class frmTourney
         fTourney.Height = fTourney.Height + 39
         frmMain.Height = frmMain.Height + 39
 
-        ' 54 is the expanded height, matching the layout in ShowAllTourneydSections.
+        ' 54 is the expanded height, matching the layout in ShowAllTourneySections.
         panSection(SectionNo).Height = 54
 
         If SectionNo = 1 Then
@@ -397,7 +397,7 @@ Partial Public Class frmTourney
     End Sub
 
 
-    Public Sub ShowAllTourneydSections()
+    Public Sub ShowAllTourneySections()
         Dim i As Integer
 
         'Expand the size of the MainForm and TourneyForm to fit all sections

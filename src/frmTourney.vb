@@ -68,9 +68,9 @@ Partial Public Class frmTourney
         InitializeComponent()
 
         ' Player(9) holds ten slots, 0 to 9, and each starts as Nothing, so every seat needs an
-        ' instance here before anything reads Player(e).
-        For e As Integer = 0 To 9
-            Player(e) = New cPlayer()
+        ' instance here before anything reads Player(i).
+        For i As Integer = 0 To 9
+            Player(i) = New cPlayer()
         Next
 
         ' This must come after InitializeComponent, because the button fields stay Nothing until
