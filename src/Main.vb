@@ -21,7 +21,7 @@ Public Class Main
     ''' <summary>
     ''' The keys of the ranks, Ace = 1 to King = 13, and of the suits in Suit order.
     ''' </summary>
-    Private Const RankKeys As String = "A23456789TJQK"
+    Friend Const RankKeys As String = "A23456789TJQK"
     Private Const SuitKeys As String = "SHDC"
     ''' <summary>
     ''' The rank typed last, waiting for its suit; 0 when there is none.

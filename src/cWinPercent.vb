@@ -17,7 +17,7 @@ Public Class cWinPercent
     ''' </summary>
     Public Sub New(ByVal Card1Value As Byte, ByVal Card2Value As Byte, ByVal Suited As String, _
     ByVal Opponents As Integer)
-        Dim Key As String = "A23456789TJQK".Chars(Card1Value - 1) & "A23456789TJQK".Chars(Card2Value - 1)
+        Dim Key As String = Main.RankKeys.Chars(Card1Value - 1) & Main.RankKeys.Chars(Card2Value - 1)
         If Ranks.IndexOf(Key.Chars(0)) > Ranks.IndexOf(Key.Chars(1)) Then Key = StrReverse(Key)
         If Card1Value <> Card2Value Then Key &= IIf(Suited = "Yes", "s", "o")
         For Each Line As String In IO.File.ReadAllLines(Application.StartupPath & "\winpercent.txt")
